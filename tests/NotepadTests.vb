@@ -70,12 +70,13 @@ Public Class NotepadTests
     <Fact>
     Sub OpenProjectReadsTheFileAndCancelKeepsTheText()
         Dim name = Path.Combine(Folder, "nota.txt")
-        File.WriteAllText(name, "città è" & vbLf & "riga due")
+        Dim content = "città è" & vbLf & "riga due"
+        File.WriteAllText(name, content)
         Text1.Text = "prima"
         Assert.Equal({"Open Project"}, Answer("File", "Open Project", FileName(name), "Cancel"))
         Assert.Equal("prima", Text1.Text)
         Assert.Equal({"Open Project"}, Answer("File", "Open Project", FileName(name), "Open"))
-        Assert.Equal("città è" & vbLf & "riga due", Text1.Text)
+        Assert.Equal(content, Text1.Text)
     End Sub
 
     <Fact>
