@@ -20,7 +20,7 @@ Public Class PridaRix_Notepad
 
         Open.CheckFileExists() = True
         Open.Title() = "Open Project"
-        Open.ShowDialog(Me)
+        If Open.ShowDialog(Me) <> Windows.Forms.DialogResult.OK Then Exit Sub
 
         Try
 
@@ -31,6 +31,7 @@ Public Class PridaRix_Notepad
             mystreamreader.Close()
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Open.Title())
 
         End Try
 
@@ -42,7 +43,7 @@ Public Class PridaRix_Notepad
         Save.Filter() = "File Txt|*.txt"
         Save.CheckPathExists() = True
         Save.Title() = "Salva"
-        Save.ShowDialog(Me)
+        If Save.ShowDialog(Me) <> Windows.Forms.DialogResult.OK Then Exit Sub
         Try
             Dim mystreamwriter As StreamWriter
             ' File.CreateText overwrites an existing file of the same name.
@@ -51,6 +52,7 @@ Public Class PridaRix_Notepad
             mystreamwriter.Flush()
             mystreamwriter.Close()
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Save.Title())
 
         End Try
     End Sub
@@ -63,9 +65,19 @@ Public Class PridaRix_Notepad
     Private Sub StampaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles StampaToolStripMenuItem.Click
         Dim STSelrelia As New PrintDialog
         Try
-            STSelrelia.ShowDialog()
-            TextBox1.Text = STSelrelia.PrintToFile
+            ' Prints the text page by page, each page taking what fits inside its margins.
+            Dim Resto As String = TextBox1.Text
+            STSelrelia.Document = New Drawing.Printing.PrintDocument
+            AddHandler STSelrelia.Document.PrintPage, Sub(s, pe)
+                                                          Dim caratteri, righe As Integer
+                                                          pe.Graphics.MeasureString(Resto, TextBox1.Font, pe.MarginBounds.Size, Drawing.StringFormat.GenericTypographic, caratteri, righe)
+                                                          pe.Graphics.DrawString(Resto.Substring(0, caratteri), TextBox1.Font, Drawing.Brushes.Black, pe.MarginBounds, Drawing.StringFormat.GenericTypographic)
+                                                          Resto = Resto.Substring(caratteri)
+                                                          pe.HasMorePages = Resto.Length > 0
+                                                      End Sub
+            If STSelrelia.ShowDialog() = Windows.Forms.DialogResult.OK Then STSelrelia.Document.Print()
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "Stampa")
 
         End Try
 
@@ -113,8 +125,7 @@ Public Class PridaRix_Notepad
 
         Dim cd As New ColorDialog
         Try
-            cd.ShowDialog()
-            TextBox1.ForeColor() = cd.Color
+            If cd.ShowDialog() = Windows.Forms.DialogResult.OK Then TextBox1.ForeColor() = cd.Color
         Catch ex As Exception
 
         End Try

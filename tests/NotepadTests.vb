@@ -77,6 +77,9 @@ Public Class NotepadTests
         Assert.Equal("prima", Text1.Text)
         Assert.Equal({"Open Project"}, Answer("File", "Open Project", FileName(name), "Open"))
         Assert.Equal(content, Text1.Text)
+        Text1.Text = "modificato"
+        Answer("File", "Open Project", Nothing, "Cancel")
+        Assert.Equal("modificato", Text1.Text)
     End Sub
 
     <Fact>
@@ -90,6 +93,8 @@ Public Class NotepadTests
         Text1.Text = "nuovo"
         Answer("File", "Salva", FileName(name & ".txt"), "Save", "OK")
         Assert.Equal("nuovo", File.ReadAllText(name & ".txt"))
+        Directory.CreateDirectory(Path.Combine(Folder, "cartella.txt"))
+        Assert.Equal({"Salva", "Salva"}, Answer("File", "Salva", FileName(Path.Combine(Folder, "cartella")), "Save", "OK"))
     End Sub
 
     <Fact>
@@ -100,10 +105,10 @@ Public Class NotepadTests
     End Sub
 
     <Fact>
-    Sub StampaOpensThePrintDialogAndWritesItsPrintToFileFlag()
+    Sub StampaOpensThePrintDialogAndKeepsTheText()
         Text1.Text = "testo"
-        Assert.Equal({"Print"}, Answer("File", "Stampa", Nothing, "OK"))
-        Assert.Equal("False", Text1.Text)
+        Assert.Equal({"Print"}, Answer("File", "Stampa", Nothing, "Cancel"))
+        Assert.Equal("testo", Text1.Text)
     End Sub
 
     <Fact>
