@@ -63,19 +63,19 @@ Public Class PridaRix_Notepad
     End Sub
 
     Private Sub StampaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles StampaToolStripMenuItem.Click
-        Dim STSelrelia As New PrintDialog
+        Dim Print As New PrintDialog
         Try
             ' Prints the text page by page, each page taking what fits inside its margins.
             Dim Resto As String = TextBox1.Text
-            STSelrelia.Document = New Drawing.Printing.PrintDocument
-            AddHandler STSelrelia.Document.PrintPage, Sub(s, pe)
-                                                          Dim caratteri, righe As Integer
-                                                          pe.Graphics.MeasureString(Resto, TextBox1.Font, pe.MarginBounds.Size, Drawing.StringFormat.GenericTypographic, caratteri, righe)
-                                                          pe.Graphics.DrawString(Resto.Substring(0, caratteri), TextBox1.Font, Drawing.Brushes.Black, pe.MarginBounds, Drawing.StringFormat.GenericTypographic)
-                                                          Resto = Resto.Substring(caratteri)
-                                                          pe.HasMorePages = Resto.Length > 0
-                                                      End Sub
-            If STSelrelia.ShowDialog() = Windows.Forms.DialogResult.OK Then STSelrelia.Document.Print()
+            Print.Document = New Drawing.Printing.PrintDocument
+            AddHandler Print.Document.PrintPage, Sub(s, pe)
+                                                     Dim caratteri, righe As Integer
+                                                     pe.Graphics.MeasureString(Resto, TextBox1.Font, pe.MarginBounds.Size, Drawing.StringFormat.GenericTypographic, caratteri, righe)
+                                                     pe.Graphics.DrawString(Resto.Substring(0, caratteri), TextBox1.Font, Drawing.Brushes.Black, pe.MarginBounds, Drawing.StringFormat.GenericTypographic)
+                                                     Resto = Resto.Substring(caratteri)
+                                                     pe.HasMorePages = Resto.Length > 0
+                                                 End Sub
+            If Print.ShowDialog() = Windows.Forms.DialogResult.OK Then Print.Document.Print()
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Stampa")
 
