@@ -27,7 +27,7 @@ Partial Class PridaRix_Notepad
         Me.ModificaToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.FontToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.TextBox1 = New System.Windows.Forms.TextBox()
-        Me.FileToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.OpenProjectToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog()
         Me.SalvaToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SaveFileDialog1 = New System.Windows.Forms.SaveFileDialog()
@@ -55,7 +55,7 @@ Partial Class PridaRix_Notepad
         '
         'FileToolStripMenuItem
         '
-        Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem1, Me.SalvaToolStripMenuItem, Me.NuovoToolStripMenuItem, Me.StampaToolStripMenuItem, Me.EsciToolStripMenuItem})
+        Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenProjectToolStripMenuItem, Me.SalvaToolStripMenuItem, Me.NuovoToolStripMenuItem, Me.StampaToolStripMenuItem, Me.EsciToolStripMenuItem})
         Me.FileToolStripMenuItem.Name = "FileToolStripMenuItem"
         Me.FileToolStripMenuItem.Size = New System.Drawing.Size(37, 20)
         Me.FileToolStripMenuItem.Text = "File"
@@ -84,11 +84,11 @@ Partial Class PridaRix_Notepad
         Me.TextBox1.Size = New System.Drawing.Size(1484, 822)
         Me.TextBox1.TabIndex = 1
         '
-        'FileToolStripMenuItem1
+        'OpenProjectToolStripMenuItem
         '
-        Me.FileToolStripMenuItem1.Name = "FileToolStripMenuItem1"
-        Me.FileToolStripMenuItem1.Size = New System.Drawing.Size(152, 22)
-        Me.FileToolStripMenuItem1.Text = "Open Project"
+        Me.OpenProjectToolStripMenuItem.Name = "OpenProjectToolStripMenuItem"
+        Me.OpenProjectToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
+        Me.OpenProjectToolStripMenuItem.Text = "Open Project"
         '
         'OpenFileDialog1
         '
@@ -181,7 +181,7 @@ Partial Class PridaRix_Notepad
     Friend WithEvents FileToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents ModificaToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents FontToolStripMenuItem As ToolStripMenuItem
-    Friend WithEvents FileToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents OpenProjectToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents TextBox1 As TextBox
     Friend WithEvents OpenFileDialog1 As OpenFileDialog
     Friend WithEvents SalvaToolStripMenuItem As ToolStripMenuItem
