@@ -18,8 +18,8 @@ Public Class PridaRix_Notepad
 
 
 
-        Open.CheckFileExists() = True
-        Open.Title() = "Open Project"
+        Open.CheckFileExists = True
+        Open.Title = "Open Project"
         If Open.ShowDialog(Me) <> Windows.Forms.DialogResult.OK Then Exit Sub
 
         Try
@@ -31,7 +31,7 @@ Public Class PridaRix_Notepad
             mystreamreader.Close()
 
         Catch ex As Exception
-            MessageBox.Show(ex.Message, Open.Title())
+            MessageBox.Show(ex.Message, Open.Title)
 
         End Try
 
@@ -40,9 +40,9 @@ Public Class PridaRix_Notepad
 
         Dim Save As New SaveFileDialog()
         ' Only .txt names are offered, and the dialog adds the extension when the user types none.
-        Save.Filter() = "File Txt|*.txt"
-        Save.CheckPathExists() = True
-        Save.Title() = "Salva"
+        Save.Filter = "File Txt|*.txt"
+        Save.CheckPathExists = True
+        Save.Title = "Salva"
         If Save.ShowDialog(Me) <> Windows.Forms.DialogResult.OK Then Exit Sub
         Try
             Dim mystreamwriter As StreamWriter
@@ -52,7 +52,7 @@ Public Class PridaRix_Notepad
             mystreamwriter.Flush()
             mystreamwriter.Close()
         Catch ex As Exception
-            MessageBox.Show(ex.Message, Save.Title())
+            MessageBox.Show(ex.Message, Save.Title)
 
         End Try
     End Sub
@@ -125,7 +125,7 @@ Public Class PridaRix_Notepad
 
         Dim cd As New ColorDialog
         Try
-            If cd.ShowDialog() = Windows.Forms.DialogResult.OK Then TextBox1.ForeColor() = cd.Color
+            If cd.ShowDialog() = Windows.Forms.DialogResult.OK Then TextBox1.ForeColor = cd.Color
         Catch ex As Exception
 
         End Try
